@@ -1,0 +1,66 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ABOUT_FRM
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.about_label = New System.Windows.Forms.Label()
+        Me.OK_Button = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'about_label
+        '
+        Me.about_label.Location = New System.Drawing.Point(12, 9)
+        Me.about_label.Name = "about_label"
+        Me.about_label.Size = New System.Drawing.Size(260, 40)
+        Me.about_label.TabIndex = 0
+        '
+        'OK_Button
+        '
+        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.OK_Button.Location = New System.Drawing.Point(197, 56)
+        Me.OK_Button.Name = "OK_Button"
+        Me.OK_Button.Size = New System.Drawing.Size(75, 23)
+        Me.OK_Button.TabIndex = 1
+        Me.OK_Button.Text = "OK"
+        Me.OK_Button.UseVisualStyleBackColor = True
+        '
+        'ABOUT_FRM
+        '
+        Me.AcceptButton = Me.OK_Button
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(284, 91)
+        Me.Controls.Add(Me.OK_Button)
+        Me.Controls.Add(Me.about_label)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "ABOUT_FRM"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents about_label As System.Windows.Forms.Label
+    Friend WithEvents OK_Button As System.Windows.Forms.Button
+
+End Class

@@ -204,6 +204,7 @@ Public Class MainFormTests
         form.Move_Item_Up.PerformClick()
         form.space_between_files.Checked = True
         form.original_filename_beginnings.Checked = True
+        ' Mono's dialog asks before it replaces a.txt, then the program refuses that input path.
         Answer("Save", a)
         Answer("OK")
         Answer("OK")

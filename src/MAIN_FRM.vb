@@ -50,36 +50,37 @@ Public Class MAIN_FRM
         ' cancels. Exit Do leaves after a successful save.
         Do While SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK
             ' Writing to an input path would truncate that file before it is read, so such paths
-            ' are refused.
-            If filenames.Contains(SaveFileDialog1.FileName) = False Then
-                Dim output As New StreamWriter(SaveFileDialog1.FileName)
+            ' are refused. The match ignores letter case, as Windows paths do.
+            If filenames.Contains(SaveFileDialog1.FileName, StringComparer.OrdinalIgnoreCase) = False Then
+                Using output As New StreamWriter(SaveFileDialog1.FileName)
 
-                ' The output follows the on-screen order, which the move buttons change.
-                For Each listitem As ListViewItem In TextFileList.Items
-                    Dim s As New System.IO.StreamReader(listitem.Text)
-                    If original_filename_beginnings.Checked = True Then
-                        ' The header line holds only the last path segment, the file name.
-                        output.WriteLine(My.Computer.FileSystem.GetName(": " & listitem.Text))
-                    End If
-                    If space_between_files.Checked = True Then
-                        output.Write(vbLf)
-                    End If
-                    ' The text is copied char by char. The reader decodes the input, and the
-                    ' writer re-encodes it with its default encoding.
-                    Do Until s.EndOfStream = True
-                        Dim allToBeWritten As Integer = s.Read()
-                        output.Write(ChrW(allToBeWritten))
-                    Loop
-                    ' This ends each file's text on a new line before the next header or file
-                    ' starts.
-                    output.WriteLine()
-                    If space_between_files.Checked = True Then
-                        output.Write(vbLf)
-                    End If
-                Next
-                ' The output may not be complete on disk until Close flushes it.
-                output.Close()
-                output.Dispose()
+                    ' The output follows the on-screen order, which the move buttons change.
+                    For Each listitem As ListViewItem In TextFileList.Items
+                        Dim s As New System.IO.StreamReader(listitem.Text)
+                        If original_filename_beginnings.Checked = True Then
+                            ' The header line holds only the last path segment, the file name.
+                            output.WriteLine(My.Computer.FileSystem.GetName(": " & listitem.Text))
+                        End If
+                        If space_between_files.Checked = True Then
+                            output.Write(vbLf)
+                        End If
+                        ' The text is copied char by char. The reader decodes the input, and the
+                        ' writer re-encodes it with its default encoding.
+                        Do Until s.EndOfStream = True
+                            Dim allToBeWritten As Integer = s.Read()
+                            output.Write(ChrW(allToBeWritten))
+                        Loop
+                        s.Close()
+                        ' This ends each file's text on a new line before the next header or file
+                        ' starts.
+                        output.WriteLine()
+                        If space_between_files.Checked = True Then
+                            output.Write(vbLf)
+                        End If
+                    Next
+                    ' The output may not be complete on disk until Close flushes it.
+                    output.Close()
+                End Using
                 status_label.Text = TextFileList.Items.Count & " Files - Joined"
                 ' Yes clears the list, No ends the whole program, and Cancel keeps the list.
                 Select Case MsgBox("All Text Files Have Been Joined And Saved. Would You Like To Clear The List And Select A New Set Of Text Files To Join?", vbYesNoCancel)

@@ -204,15 +204,20 @@ Public Class MainFormTests
         form.Move_Item_Up.PerformClick()
         form.space_between_files.Checked = True
         form.original_filename_beginnings.Checked = True
-        ' Mono's dialog asks before it replaces a.txt, then the program refuses that input path.
+        ' Mono's dialog asks before it replaces a.txt, then the program refuses that input path,
+        ' and refuses it again in other letter case.
         Answer("Save", a)
         Answer("OK")
+        Answer("OK")
+        Answer("Save", "A.txt")
         Answer("OK")
         Answer("Save", joined)
         Answer("Cancel")
         form.Save_Combined_Button.PerformClick()
         Dim nl = Environment.NewLine
         Assert.Equal("alpha", File.ReadAllText(a))
+        ' The inputs are closed once joined, so they can be written again.
+        File.WriteAllText(a, "alpha")
         Assert.Equal("b.txt" & nl & vbLf & "beta" & nl & vbLf & "a.txt" & nl & vbLf & "alpha" & nl & vbLf, File.ReadAllText(joined))
         Assert.Equal("2 Files - Joined", form.status_label.Text)
         Assert.Equal({"b.txt", "a.txt"}, Listed())

@@ -67,8 +67,7 @@ Public Class MAIN_FRM
                         ' The text is copied char by char. The reader decodes the input, and the
                         ' writer re-encodes it with its default encoding.
                         Do Until s.EndOfStream = True
-                            Dim allToBeWritten As Integer = s.Read()
-                            output.Write(ChrW(allToBeWritten))
+                            output.Write(ChrW(s.Read()))
                         Loop
                         s.Close()
                         ' This ends each file's text on a new line before the next header or file

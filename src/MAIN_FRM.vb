@@ -97,11 +97,11 @@ Public Class MAIN_FRM
         Loop
     End Sub
 
-    Private Sub Label2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles about_link.LinkClicked
+    Private Sub about_link_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles about_link.LinkClicked
         ABOUT_FRM.ShowDialog()
     End Sub
 
-    Private Sub Label3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lpc_link.LinkClicked
+    Private Sub lpc_link_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lpc_link.LinkClicked
         Using p As Process = Process.Start(":}")
         End Using
     End Sub
